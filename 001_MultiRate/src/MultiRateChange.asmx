@@ -1,0 +1,1 @@
+<%@ WebService Language="vb" Codebehind="MultiRateChange.asmx.vb" Class="MultiRate.MultiRateChange" %>
