@@ -36,4 +36,14 @@ Public Class ServiceTests
     Public Sub MultiChangeRefusesYenThatIsNotANumber()
         Assert.Equal(HttpStatusCode.InternalServerError, Post("MultiRate/MultiRateChange.asmx/MultiChange", "yen", "abc").StatusCode)
     End Sub
+
+    <Fact>
+    Public Sub AAnswersDollarsInYen()
+        Assert.Equal("$10は￥1,200", Answer(Post("RateChange/RateChange.asmx/a", "dol", "10")).Root.Value)
+    End Sub
+
+    <Fact>
+    Public Sub AAnswersYenBeyondTheIntegerRange()
+        Assert.Equal("$20000000は￥2,400,000,000", Answer(Post("RateChange/RateChange.asmx/a", "dol", "20000000")).Root.Value)
+    End Sub
 End Class

@@ -43,10 +43,10 @@ Public Class RateChange
 
     <WebMethod(Description:="ドルを円に換算するメソッドです")> _
     Public Function a(ByVal dol As Integer) As String
-        ' The multiply is Integer, so inputs above 17,895,697 overflow. The currency symbol and
+        ' The currency symbol and
         ' grouping come from the server culture: 10 gives 1200, shown as ¥1,200 under Japanese
         ' culture.
-        Return "$" & dol & "は" & Format((dol * 120), "Currency")
+        Return "$" & dol & "は" & Format((dol * 120L), "Currency")
     End Function
 
 #End Region

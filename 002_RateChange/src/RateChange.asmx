@@ -1,0 +1,1 @@
+<%@ WebService Language="vb" Codebehind="RateChange.asmx.vb" Class="RateChange.RateChange" %>
