@@ -43,10 +43,9 @@ Public Class RateChange
 
     <WebMethod(Description:="ドルを円に換算するメソッドです")> _
     Public Function a(ByVal dol As Integer) As String
-        ' The currency symbol and
-        ' grouping come from the server culture: 10 gives 1200, shown as ¥1,200 under Japanese
-        ' culture.
-        Return "$" & dol & "は" & Format((dol * 120L), "Currency")
+        ' The currency symbol and grouping come from the server culture: 10 gives 1200, shown as
+        ' ¥1,200 under Japanese culture.
+        Return "$" & dol & "は" & Format(dol * 120L, "Currency")
     End Function
 
 #End Region
